@@ -29,8 +29,6 @@ Public NotInheritable Class RunningProgram
             Thread.Sleep(50)
             Window = Application.OpenForms.OfType(Of Global.EMICalculator.EMI)().FirstOrDefault()
         Loop
-        ' Lets the window handle what showing it posted, such as its Shown event.
-        Window.Invoke(New MethodInvoker(AddressOf Application.DoEvents))
     End Sub
 
     ''' <summary>Runs a step on the UI thread and hands it the main form.</summary>
