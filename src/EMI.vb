@@ -33,8 +33,8 @@ Public Class EMI
             My.Settings.RanApplication = True
         End If
         If SavedOnce Then
-            ' The relative name is opened with the program associated with .txt files.
-            System.Diagnostics.Process.Start(Save_File_Name)
+            ' The saved file is opened with the program associated with .txt files.
+            System.Diagnostics.Process.Start(Application.StartupPath & "\" & Save_File_Name)
         End If
     End Sub
 
@@ -122,8 +122,8 @@ Public Class EMI
 
 
         ' IsNumeric is False for empty text, so an empty or partial field leaves the previous
-        ' results on screen.
-        If IsNumeric(Principal.Text) And IsNumeric(LoanTerm.Text) And IsNumeric(Rate.Text) Then
+        ' results on screen, and so does a zero term, which has no payments.
+        If IsNumeric(Principal.Text) And IsNumeric(LoanTerm.Text) And IsNumeric(Rate.Text) AndAlso LoanTerm.Text <> 0 Then
             GetCurrencySymbol()
             If Principal.Text <> "" Then
                 pamount = Principal.Text
@@ -155,8 +155,12 @@ Public Class EMI
             oneplusr = (1 + rrate) ^ nnterm
             ' Standard amortising payment P·r·(1+r)^n / ((1+r)^n − 1). With the form defaults of
             ' 1,000,000 at 10.5% over 10 years, r = 0.00875 and n = 120, giving about 13,494 a
-            ' month.
-            emipm = (pamount * rrate * oneplusr) / (oneplusr - 1)
+            ' month. At a zero rate this would be 0/0, and the loan is split into equal payments.
+            If rrate = 0 Then
+                emipm = pamount / nnterm
+            Else
+                emipm = (pamount * rrate * oneplusr) / (oneplusr - 1)
+            End If
             totalpayment = (emipm) * (nnterm)
             totalinterest = totalpayment - pamount
             MEMI.Text = cSymbol & " " & Format(Math.Round(emipm, 2), "#,##0.00")
@@ -224,14 +228,14 @@ Public Class EMI
     End Sub
 
     Private Sub Save_Click(sender As Object, e As System.EventArgs) Handles Save.Click
-        ' Any error in the save is passed over, so success is judged afterwards only by whether
-        ' the file exists.
+        ' An error in the save is passed over but kept in Err, so the save counts as done only
+        ' with no error and the file in place.
         On Error Resume Next
 
-        If Not FileInUse(Save_File_Name) Then
+        If Not FileInUse(Application.StartupPath & "\" & Save_File_Name) Then
         
             SaveCalculations.SaveCalculation()
-            If File.Exists(Application.StartupPath & "\" & Save_File_Name) Then
+            If Err.Number = 0 And File.Exists(Application.StartupPath & "\" & Save_File_Name) Then
                 MsgBox("EMI Calculation saved successfully." & vbCrLf & _
                         "File is saved in the following location:" & vbCrLf & Application.StartupPath & "\" & Save_File_Name, MsgBoxStyle.Information, "EMI Calculator")
                 SavedOnce = True

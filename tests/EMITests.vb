@@ -40,8 +40,11 @@ Public Class EMITests
                             Assert.NotEqual(before, main.MEMI.Text)
                         Next
                         Assert.Equal({"$ 10,379.18", "$ 122,750.66", "$ 622,750.66"}, Results(main))
+                        main.Rate.Text = "0"
+                        Assert.Equal({"$ 8,333.33", "$ 0.00", "$ 500,000.00"}, Results(main))
+                        main.LoanTerm.Text = "0"
                         main.Rate.Text = ""
-                        Assert.Equal({"$ 10,379.18", "$ 122,750.66", "$ 622,750.66"}, Results(main))
+                        Assert.Equal({"$ 8,333.33", "$ 0.00", "$ 500,000.00"}, Results(main))
                         main.Principal.Text = "120000"
                         main.Rate.Text = "8"
                         main.Month.Checked = True
@@ -109,7 +112,7 @@ Public Class EMITests
     End Sub
 
     <Fact>
-    Public Sub SaveWritesNothingWhileTheFileIsHeldOpenElsewhere()
+    Public Sub SaveThatCannotWriteReportsAFailure()
         File.WriteAllText(SavedFile, "")
         Dim message As String
         Using held As New FileStream(SavedFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
@@ -117,6 +120,11 @@ Public Class EMITests
         End Using
         Assert.StartsWith("It seems the file 'saved_emi_calculations.txt' is open in another program", message)
         Assert.Equal(0, New FileInfo(SavedFile).Length)
+        ' An earlier file is there, but appending fails: the file is a link to /dev/full, which cannot seek to its end.
+        File.Delete(SavedFile)
+        Process.Start(New ProcessStartInfo("ln", "-s /dev/full """ & SavedFile & """") With {.UseShellExecute = False}).WaitForExit()
+        message = Program.RunAndReadMessage(Sub(main) RunningProgram.Raise(main.Save, "OnClick", EventArgs.Empty))
+        Assert.StartsWith("Failed to save EMI Calculation.", message)
     End Sub
 
     <Fact>
