@@ -4,7 +4,7 @@ Public Class SaveCalculations
 
     Public Shared Sub SaveCalculation()
         ' This text is added only once to the file.
-        Dim logfilesc As StreamWriter = File.AppendText(System.Windows.Forms.Application.StartupPath & "\saved_emi_calculations.txt")
+        Dim logfilesc As StreamWriter = File.AppendText(System.Windows.Forms.Application.StartupPath & "\" & EMI.Save_File_Name)
         Try
             ' Write to the File:
             If Not My.Forms.EMI.SavedOnce Then
@@ -22,7 +22,7 @@ Public Class SaveCalculations
         End Try
 
         ' Open the file to read from.
-        Using logfilehd As StreamReader = File.OpenText(System.Windows.Forms.Application.StartupPath & "\saved_emi_calculations.txt")
+        Using logfilehd As StreamReader = File.OpenText(System.Windows.Forms.Application.StartupPath & "\" & EMI.Save_File_Name)
             DumpLog(logfilehd)
         End Using
     End Sub
