@@ -14,6 +14,8 @@ Public Class EMITests
         File.Delete(SavedFile)
     End Sub
 
+    Private Shared ReadOnly ClickSave As Action(Of Global.EMICalculator.EMI) = Sub(main) RunningProgram.Raise(main.Save, "OnClick", EventArgs.Empty)
+
     Private Shared Function Results(main As Global.EMICalculator.EMI) As String()
         Return {main.MEMI.Text, main.TIP.Text, main.TP.Text}
     End Function
@@ -96,8 +98,8 @@ Public Class EMITests
     <Fact>
     Public Sub SaveWritesTheHeaderOnceAndAppendsEachCalculation()
         File.Delete(SavedFile)
-        Dim message = Program.RunAndReadMessage(Sub(main) RunningProgram.Raise(main.Save, "OnClick", EventArgs.Empty))
-        Program.RunAndReadMessage(Sub(main) RunningProgram.Raise(main.Save, "OnClick", EventArgs.Empty))
+        Dim message = Program.RunAndReadMessage(ClickSave)
+        Program.RunAndReadMessage(ClickSave)
         Assert.Equal("EMI Calculation saved successfully." & vbCrLf & "File is saved in the following location:" & vbCrLf &
                      Application.StartupPath & "\" & Global.EMICalculator.EMI.Save_File_Name, message)
         ' Line ends are compared as vbLf, since WriteLine ends lines with Mono's vbLf.
@@ -116,14 +118,14 @@ Public Class EMITests
         File.WriteAllText(SavedFile, "")
         Dim message As String
         Using held As New FileStream(SavedFile, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
-            message = Program.RunAndReadMessage(Sub(main) RunningProgram.Raise(main.Save, "OnClick", EventArgs.Empty))
+            message = Program.RunAndReadMessage(ClickSave)
         End Using
         Assert.StartsWith("It seems the file 'saved_emi_calculations.txt' is open in another program", message)
         Assert.Equal(0, New FileInfo(SavedFile).Length)
         ' An earlier file is there, but appending fails: the file is a link to /dev/full, which cannot seek to its end.
         File.Delete(SavedFile)
         Process.Start(New ProcessStartInfo("ln", "-s /dev/full """ & SavedFile & """") With {.UseShellExecute = False}).WaitForExit()
-        message = Program.RunAndReadMessage(Sub(main) RunningProgram.Raise(main.Save, "OnClick", EventArgs.Empty))
+        message = Program.RunAndReadMessage(ClickSave)
         Assert.StartsWith("Failed to save EMI Calculation.", message)
     End Sub
 
