@@ -67,7 +67,7 @@ Public Class EMI
         EmiCalculation()
     End Sub
 
-    Private Sub Pricipal_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Principal.KeyPress
+    Private Sub Principal_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Principal.KeyPress
         ' Allows digits, control keys such as Backspace, and a "." only while the text holds none
         ' yet.
         If Not Char.IsDigit(e.KeyChar) _
@@ -203,7 +203,7 @@ Public Class EMI
         End If
     End Sub
 
-    Private Sub PictureBox1_Click(sender As Object, e As System.EventArgs) Handles InfoButton.Click
+    Private Sub InfoButton_Click(sender As Object, e As System.EventArgs) Handles InfoButton.Click
         Dim EMILocation As Drawing.Point
         EMILocation = Me.Location
         AboutBox.Location = New Drawing.Point(EMILocation.X + 508, EMILocation.Y + 44)
@@ -214,12 +214,12 @@ Public Class EMI
         End If
     End Sub
 
-    Private Sub PictureBox2_Click(sender As Object, e As System.EventArgs) Handles ClipboardButton.Click
+    Private Sub ClipboardButton_Click(sender As Object, e As System.EventArgs) Handles ClipboardButton.Click
         Clipboard.SetText(CBText)
         MsgBox("EMI Details Copied to Clipboard.", vbInformation, "EMI Calculator")
     End Sub
 
-    Private Sub PictureBox3_Click(sender As Object, e As System.EventArgs) Handles FBLikeButton.Click
+    Private Sub FBLikeButton_Click(sender As Object, e As System.EventArgs) Handles FBLikeButton.Click
         If IsOnline() = True Then
             System.Diagnostics.Process.Start("https://www.facebook.com/" & "Fernwick")
         Else
