@@ -163,10 +163,10 @@ Public Class EMI
             End If
             totalpayment = (emipm) * (nnterm)
             totalinterest = totalpayment - pamount
-            MEMI.Text = cSymbol & " " & Format(Math.Round(emipm, 2), "#,##0.00")
-            TIP.Text = cSymbol & " " & Format(Math.Round(totalinterest, 2), "#,##0.00")
-            TP.Text = cSymbol & " " & Format(Math.Round(totalpayment, 2), "#,##0.00")
-            CBText = "Loan Amount: " & cSymbol & " " & pamount & vbCrLf & _
+            MEMI.Text = CSymbol & " " & Format(Math.Round(emipm, 2), "#,##0.00")
+            TIP.Text = CSymbol & " " & Format(Math.Round(totalinterest, 2), "#,##0.00")
+            TP.Text = CSymbol & " " & Format(Math.Round(totalpayment, 2), "#,##0.00")
+            CBText = "Loan Amount: " & CSymbol & " " & pamount & vbCrLf & _
             "Interest Rate: " & Rate.Text & " % p.a." & vbCrLf & _
             "Loan Term: " & LoanTerm.Text & termin & vbCrLf & vbCrLf & _
             "Monthly Payment (EMI): " & MEMI.Text & vbCrLf & _
@@ -178,10 +178,9 @@ Public Class EMI
 
     Private Function GetCurrencySymbol() As String
         ' Formats zero in the current culture's currency format and strips digits, dots and
-        ' commas, leaving the symbol. This also sets CSymbol, because names are not
-        ' case-sensitive.
+        ' commas, leaving the symbol. This also sets CSymbol.
         GetCurrencySymbol = Replace(Replace(Replace(Format(0, "Currency"), ".", ""), "0", ""), ",", "")
-        cSymbol = GetCurrencySymbol
+        CSymbol = GetCurrencySymbol
     End Function
 
     Private Function IsOnline() As Boolean
