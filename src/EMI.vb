@@ -198,7 +198,7 @@ Public Class EMI
         If IsOnline() = True Then
             System.Diagnostics.Process.Start("http://www.fernwick.example/")
         Else
-            MsgBox("Unable to connect to the Internet.", 48, "Fernwick.example")
+            MsgBox("Unable to connect to the Internet.", MsgBoxStyle.Exclamation, "Fernwick.example")
         End If
     End Sub
 
@@ -222,7 +222,7 @@ Public Class EMI
         If IsOnline() = True Then
             System.Diagnostics.Process.Start("https://www.facebook.com/" & "Fernwick")
         Else
-            MsgBox("Unable to connect to the Internet.", 48, "Fernwick.example")
+            MsgBox("Unable to connect to the Internet.", MsgBoxStyle.Exclamation, "Fernwick.example")
         End If
     End Sub
 
