@@ -17,7 +17,7 @@ Public NotInheritable Class AboutBox
         End If
         Me.Text = String.Format("About {0}", applicationTitle)
         ' Initialize all of the text displayed on the About Box.
-        Dim version As Object = "Version " & My.Application.Info.Version.ToString
+        Dim version As String = "Version " & My.Application.Info.Version.ToString
         Dim copyright As String = My.Application.Info.Copyright
         version_details.Text = applicationTitle & vbCrLf & _
                                version & vbCrLf & _
@@ -44,7 +44,7 @@ Public NotInheritable Class AboutBox
         Try
             ' Only name resolution of this host is tested, and any exception counts as offline.
             ' The lookup blocks the window until it returns or fails.
-            Dim entry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry("www.google.com")
+            System.Net.Dns.GetHostEntry("www.google.com")
             Return True
         Catch ex As Exception
             Return False

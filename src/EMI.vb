@@ -187,7 +187,7 @@ Public Class EMI
         Try
             ' Any failure to resolve the host name is taken to mean the machine is offline. The
             ' lookup runs on the UI thread.
-            Dim Entry As IPHostEntry = Dns.GetHostEntry("www.fernwick.example")
+            Dns.GetHostEntry("www.fernwick.example")
             IsOnline = True
         Catch ex As Exception
             IsOnline = False
